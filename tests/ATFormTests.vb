@@ -191,7 +191,7 @@ Public Class ATFormTests
                                             For Each box As Form In Application.OpenForms
                                                 If box IsNot form Then
                                                     closer.Stop()
-                                                    shown = box.Text & " " & CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                                                    shown = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
                                                     box.Close()
                                                     Exit For
                                                 End If
