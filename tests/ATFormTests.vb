@@ -1,13 +1,3 @@
-Imports System.Collections.Concurrent
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
-Imports System.Threading
-Imports DrateTo
-Imports Xunit
-
 ' Each test drives ATForm as Main shows it, against the device stand-in on a free loopback port.
 Public Class ATFormTests
 

@@ -2,9 +2,6 @@
 ' Usage: Device.exe PORT LEVEL... listens on http://127.0.0.1:PORT/ and answers each POST to
 ' /cgi/at whose JSON cmd is AT*WSRSS? with the next of the given levels, in turn, as
 ' {"rsp":["*WSRSS:LEVEL"]}; any other request, or a level given as ERROR, gets {"rsp":["ERROR"]}.
-Imports System.IO
-Imports System.Net
-Imports System.Web.Script.Serialization
 
 Module Device
     Sub Main(ByVal args() As String)

@@ -1,7 +1,6 @@
 ' Stand-in for the Visual Basic PowerPacks shapes (ShapeContainer, Shape, RectangleShape), which
 ' are not to be had here: only the members that ATForm calls. The container is a control that
 ' paints its shapes, the first of the collection on top, and repaints when a shape changes.
-Imports System.Collections.ObjectModel
 
 Public Enum BackStyle
     Transparent
