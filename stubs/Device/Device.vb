@@ -5,10 +5,11 @@
 
 Module Device
     Sub Main(ByVal args() As String)
+        Dim prefix As String = "http://127.0.0.1:" & args(0) & "/"
         Dim listener As New HttpListener()
-        listener.Prefixes.Add("http://127.0.0.1:" & args(0) & "/")
+        listener.Prefixes.Add(prefix)
         listener.Start()
-        Console.WriteLine("Listening on http://127.0.0.1:" & args(0) & "/")
+        Console.WriteLine("Listening on " & prefix)
         Dim turn As Integer = 0
         Do
             Dim context As HttpListenerContext = listener.GetContext()
