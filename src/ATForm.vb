@@ -18,7 +18,7 @@ Public Class ATForm
             ' Enable the button for canceling.
             startAsyncButton.Text = "Stop"
             ' Start the asynchronous operation.
-            backgroundWorker1.RunWorkerAsync()
+            backgroundWorker1.RunWorkerAsync(TextBoxIP.Text)
         Else
             ' This only sets a flag, so polling stops after the current request and pause.
             backgroundWorker1.CancelAsync()
@@ -37,7 +37,7 @@ Public Class ATForm
 
         ' Start the time-consuming operation.
         Dim ip As String
-        ip = TextBoxIP.Text
+        ip = e.Argument
         e.Result = Me.ComputeAT(ip, worker, e)
     End Sub
     Private Sub backgroundWorker1_RunWorkerCompleted(ByVal sender As Object, _
@@ -177,14 +177,15 @@ Public Class ATForm
         Try
             requestStream = req.GetRequestStream()
             requestStream.Write(postByteArray, 0, postByteArray.Length)
-            Dim resp As WebResponse = req.GetResponse
-            responseStatus = CType(resp, HttpWebResponse).StatusDescription
-            requestStream = resp.GetResponseStream()
-            Dim sr As StreamReader = New StreamReader(requestStream)
-            responseData = sr.ReadToEnd
-            sr.Close()
             requestStream.Close()
-            resp.Close()
+            Using resp As WebResponse = req.GetResponse
+                responseStatus = CType(resp, HttpWebResponse).StatusDescription
+                requestStream = resp.GetResponseStream()
+                Dim sr As StreamReader = New StreamReader(requestStream)
+                responseData = sr.ReadToEnd
+                sr.Close()
+                requestStream.Close()
+            End Using
         Catch ex As Exception
             ' Any failure stops polling: the error text is still shown, then the loop sees the
             ' flag on its next pass and ends as cancelled.
