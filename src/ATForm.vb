@@ -173,18 +173,18 @@ Public Class ATForm
         Dim postByteArray() As Byte = enc.GetBytes(s)
         ' HttpWebRequest needs the length set before the request stream is opened.
         req.ContentLength = postByteArray.Length
-        Dim requestStream As Stream
+        Dim dataStream As Stream
         Try
-            requestStream = req.GetRequestStream()
-            requestStream.Write(postByteArray, 0, postByteArray.Length)
-            requestStream.Close()
+            dataStream = req.GetRequestStream()
+            dataStream.Write(postByteArray, 0, postByteArray.Length)
+            dataStream.Close()
             Using resp As WebResponse = req.GetResponse
                 responseStatus = CType(resp, HttpWebResponse).StatusDescription
-                requestStream = resp.GetResponseStream()
-                Dim sr As StreamReader = New StreamReader(requestStream)
+                dataStream = resp.GetResponseStream()
+                Dim sr As StreamReader = New StreamReader(dataStream)
                 responseData = sr.ReadToEnd
                 sr.Close()
-                requestStream.Close()
+                dataStream.Close()
             End Using
         Catch ex As Exception
             ' Any failure stops polling: the error text is still shown, then the loop sees the
