@@ -142,7 +142,7 @@ Public Class ATForm
         Dim risult As String
 
         ' The upper bound keeps count within Integer range when it is passed to getRSSI.
-        For count As UInteger = 0 To &H7FFFFFFE
+        For count As UInteger = 0 To Integer.MaxValue - 1
             ' Check for a pending cancellation.
             If (worker.CancellationPending) Then
                 e.Cancel = True
@@ -158,7 +158,7 @@ Public Class ATForm
             End If
 
         Next
-        Return &H7FFFFFFF
+        Return Integer.MaxValue
     End Function
     Private Function getRSSI(ByVal ip As String, ByVal i As Integer, ByVal worker As BackgroundWorker, ByVal e As System.ComponentModel.DoWorkEventArgs)
         ' These defaults make a failed request still return text with "ERROR", which SetText shows
