@@ -118,9 +118,9 @@ Public Class ATForm
         Dim yy As Integer = y + (300 - h)
         Me.RectangleShape2.Size = New Size(16, h)
         Me.RectangleShape2.Location = New Point(x, yy)
-        If rssi < (-80) Then
+        If rssi < -80 Then
             Me.RectangleShape2.BackColor = Color.Red
-        ElseIf rssi < (0 - topNull) Then
+        ElseIf rssi < -topNull Then
             Dim r As Integer
             r = rssi + topNull
             Dim gg As Integer
@@ -131,7 +131,7 @@ Public Class ATForm
             rr = 47 - (r * 2)
             Me.Label2.Text = rssi.ToString & " " & r.ToString & " " & gg.ToString & " " & b.ToString & " " & rr.ToString
             ' The three values go to red, green and blue in that order.
-            Me.RectangleShape2.BackColor = Color.FromArgb(CInt(gg), CInt(b), CInt(rr))
+            Me.RectangleShape2.BackColor = Color.FromArgb(gg, b, rr)
         Else
             Me.RectangleShape2.BackColor = Color.LimeGreen
         End If
