@@ -48,7 +48,7 @@ Partial Class ATForm
         Me.Label3 = New System.Windows.Forms.Label
         Me.Label5 = New System.Windows.Forms.Label
         Me.Label7 = New System.Windows.Forms.Label
-        Me.v = New System.Windows.Forms.Label
+        Me.Label14 = New System.Windows.Forms.Label
         Me.Label8 = New System.Windows.Forms.Label
         Me.Label11 = New System.Windows.Forms.Label
         Me.Label12 = New System.Windows.Forms.Label
@@ -284,17 +284,17 @@ Partial Class ATForm
         Me.Label7.Text = "-40"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.BottomRight
         '
-        'v
+        'Label14
         '
-        Me.v.BackColor = System.Drawing.Color.White
-        Me.v.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Underline, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.v.Location = New System.Drawing.Point(17, 185)
-        Me.v.Margin = New System.Windows.Forms.Padding(0)
-        Me.v.Name = "v"
-        Me.v.Size = New System.Drawing.Size(33, 30)
-        Me.v.TabIndex = 28
-        Me.v.Text = "-50"
-        Me.v.TextAlign = System.Drawing.ContentAlignment.BottomRight
+        Me.Label14.BackColor = System.Drawing.Color.White
+        Me.Label14.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Underline, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label14.Location = New System.Drawing.Point(17, 185)
+        Me.Label14.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(33, 30)
+        Me.Label14.TabIndex = 28
+        Me.Label14.Text = "-50"
+        Me.Label14.TextAlign = System.Drawing.ContentAlignment.BottomRight
         '
         'Label8
         '
@@ -384,7 +384,7 @@ Partial Class ATForm
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Label8)
-        Me.Controls.Add(Me.v)
+        Me.Controls.Add(Me.Label14)
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.Label3)
@@ -437,7 +437,7 @@ Partial Class ATForm
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents v As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
